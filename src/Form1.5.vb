@@ -403,8 +403,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
-        RichTextBox1.Copy() 'ｺﾋﾟー
-        RichTextBox2.Copy()
+        ' 選んだ所の無い方を写すと（Mono では）クリップボードが空になるので、選んだ所のある方だけ写す
+        If RichTextBox1.SelectionLength > 0 Then RichTextBox1.Copy() 'ｺﾋﾟー
+        If RichTextBox2.SelectionLength > 0 Then RichTextBox2.Copy()
     End Sub
 
     ''' <summary>
