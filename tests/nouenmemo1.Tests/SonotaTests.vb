@@ -93,17 +93,19 @@ Public Class SonotaTests
         Assert.True(yomudake)
     End Sub
 
-    '14 アラーム：日付の箱をダブルクリックすると空いた最初の行にチェック付きで入り、保存・待機で書いて隠れる
+    '14 アラーム：カレンダーで開き、日付の箱をダブルクリックすると空いた最初の行にチェック付きで入り、保存・待機で書いて隠れる
     <Fact>
     Public Sub Alarm_DoubleClick()
         TaneSakusei()
         HatakeSakusei("畑1.dat", "やさがお")
         Dim f = Kidou()
         Dim hiduke = f.TextBox4.Text
+        ' カレンダーで開く（初めてなので アラーム設定v2.dat を作る）
         Kotaeru(DialogResult.OK)
+        f.MenuItem7.PerformClick()
+        Dim f5 = Hiraita(Of Form5)()
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(f.TextBox4, {EventArgs.Empty})
-        Dim f5 = Hiraita(Of Form5)()
         Matsu(1.5)
         Assert.Equal({hiduke, ""}, {f5.TextBox2.Text, f5.TextBox3.Text})
         Assert.True(f5.CheckBox2.Checked)
