@@ -122,7 +122,7 @@ Partial Public Class Form1
     ''' 時刻を表示している箱で、その時刻が来ていれば赤の太字、まだなら黒の標準（１０ポイント）にする。
     ''' </summary>
     Private Function fucHantei(ByVal box As TextBox, ByVal strJikoku As String) As Boolean
-        Dim blnKita As Boolean = IsDate(box.Text) AndAlso CDate(strJikoku) <= Now
+        Dim blnKita As Boolean = IsDate(box.Text) AndAlso IsDate(strJikoku) AndAlso CDate(strJikoku) <= Now
         Dim style As FontStyle = If(blnKita, FontStyle.Bold, FontStyle.Regular)
         box.ForeColor = If(blnKita, Color.Red, Color.Black)
         If box.Font.Style <> style Then box.Font = New Font(box.Font.FontFamily, 10.0F, style)

@@ -395,8 +395,8 @@ Partial Public Class Form1
             RichTextBox2.Text = RichTextBox2.Text + fa_da_memo1(f) + " "  '色
             RichTextBox1.Text = RichTextBox1.Text + fa_da_memo3(f)  'メモ
             RichTextBox2.Text = RichTextBox2.Text + fa_da_memo3(f)  'メモ
-            RichTextBox1.Text = RichTextBox1.Text + vbCr
-            RichTextBox2.Text = RichTextBox2.Text + vbCr
+            RichTextBox1.Text = RichTextBox1.Text + vbCrLf
+            RichTextBox2.Text = RichTextBox2.Text + vbCrLf
         Next
 
 

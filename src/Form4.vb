@@ -17,7 +17,7 @@ Public Class Form4
         ' Tane と strMemo は Form1_Load が 種v2.dat から読んでいる
         For hasi = 0 To 50
             If Tane(hasi) = strTane_set Then
-                RichTextBox1.Text = strMemo(hasi)
+                RichTextBox1.Text = Replace(strMemo(hasi), vbCr, vbCrLf) 'メモの改行は vbCr
                 Exit For
             End If
         Next

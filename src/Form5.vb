@@ -348,6 +348,8 @@ Public Class Form5
             strUke = ""
         End If
 
+        '上の行の警告時刻を持ち越さない
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox3.Text) = True And CheckBox3.Checked = True Then
             dat_UkeSec = CDate(TextBox3.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -394,6 +396,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox4.Text) = True And CheckBox4.Checked = True Then
             dat_UkeSec = CDate(TextBox4.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -439,6 +442,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox5.Text) = True And CheckBox5.Checked = True Then
             dat_UkeSec = CDate(TextBox5.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -485,6 +489,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox6.Text) = True And CheckBox6.Checked = True Then
             dat_UkeSec = CDate(TextBox6.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -530,6 +535,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox7.Text) = True And CheckBox7.Checked = True Then
             dat_UkeSec = CDate(TextBox7.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -577,6 +583,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox8.Text) = True And CheckBox8.Checked = True Then
             dat_UkeSec = CDate(TextBox8.Text)
             dat_UkeSec1 = dat_UkeSec
@@ -623,6 +630,7 @@ Public Class Form5
             strUke = ""
         End If
 
+        dat_UkeSec0 = Nothing
         If IsDate(TextBox9.Text) = True And CheckBox9.Checked = True Then
             dat_UkeSec = CDate(TextBox9.Text)
             dat_UkeSec1 = dat_UkeSec

@@ -114,7 +114,12 @@ Public Class Form1Tests
     '4 判定：時刻が来た段階は赤の太字、作業が空なら色で知らせ、Timer1 が追いかける
     <Fact>
     Public Sub Hantei()
-        Dim f = TaneToKidou("やさがお")
+        '種を選ぶ前に段階の箱へ日付を入れても、印は付かずタイマーも止まらない
+        Dim f = TaneToKidou("")
+        f.TextBox4.Text = "2026/12/16"
+        Matsu(1.5)
+        Assert.Equal(Color.Black, f.TextBox4.ForeColor)
+        f.ComboBox1.SelectedItem = "やさがお"
         f.TextBox3.Text = CStr(Now.AddDays(-10))
         f.Button3.PerformClick()
         For Each b In {f.TextBox3, f.TextBox4, f.TextBox6, f.TextBox7, f.TextBox9}
@@ -331,8 +336,8 @@ Public Class Form1Tests
         f.TextBox25.Text = "北側"
         f.Button25.PerformClick()
         Dim gyou = "1  めだ豆　　　　　　　 赤 北側"
-        Assert.StartsWith(gyou, f.RichTextBox1.Text)
-        Assert.Contains("2  ロ　　　　　　　　　  ", f.RichTextBox1.Text)
+        Assert.Equal(gyou, f.RichTextBox1.Lines(0))
+        Assert.Equal("2  ロ　　　　　　　　　  ", f.RichTextBox1.Lines(1))
         Assert.Equal(f.RichTextBox1.Text, f.RichTextBox2.Text)
 
         f.RichTextBox1.Select(0, gyou.Length)

@@ -80,16 +80,18 @@ Public Class SonotaTests
         Assert.Empty(Deta)
 
         f.ComboBox1.SelectedItem = "めだ豆"
-        Dim memo As String = Nothing, yomudake As Boolean
+        Dim memo As String = Nothing, ichigyoume As String = Nothing, yomudake As Boolean
         Kotaeru(Sub(g)
                     Dim f4 = CType(g, Form4)
                     memo = f4.RichTextBox1.Text
+                    ichigyoume = f4.RichTextBox1.Lines(0)
                     yomudake = f4.RichTextBox1.ReadOnly
                     f4.Button1.PerformClick()
                 End Sub)
         f.Button15.PerformClick()
         Assert.Equal({"種メモ めだ豆"}, Deta)
         Assert.Contains("めだ豆×サボッテン花＝ジャック豆", memo)
+        Assert.Equal("交配", ichigyoume)
         Assert.True(yomudake)
     End Sub
 
@@ -137,6 +139,11 @@ Public Class SonotaTests
             Matsu(3)
             Assert.Equal(Color.Red, f.TextBox2.ForeColor)
             Assert.True(New FileInfo("played.raw").Length > ookisa)
+            '他の行の色は、その行の時刻だけで決まる
+            f.TextBox3.Text = CStr(Now.AddDays(1))
+            f.CheckBox3.Checked = True
+            Matsu(1.5)
+            Assert.Equal(Color.Black, f.TextBox3.ForeColor)
         End Using
     End Sub
 
