@@ -364,6 +364,7 @@ Partial Public Class Form1
         sabun_date = (sabun_date + sabun_sec) * -1
         d1 = DateAdd(Itvl, sabun_date, d1)
         TextBox3.Text = d1
+        TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
 
         keisan()
     End Sub

@@ -569,6 +569,7 @@ Partial Public Class Form1
         dblyobi = (dblyobi + (tmp * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij) * -1
         Fix = DateAdd(syanai, dblyobi, datekeisan)
         TextBox3.Text = CStr(Fix)
+        TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         ' keisan then recomputes every stage, TextBox6 included, from the new sowing time.
         Call keisan()   '計算する
         '**************************************************************************

@@ -58,6 +58,7 @@ Partial Public Class Form1
 
         d_c = DateAdd(s1, diffs, d_c) '引算　実際方向
         TextBox3.Text = CDate(d_c)
+        TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()
 
     End Sub
@@ -124,6 +125,7 @@ Partial Public Class Form1
         diffs = diffs * -1
         d_c = DateAdd(s1, diffs, d_c)
         TextBox3.Text = CDate(d_c)
+        TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()
     End Sub
 
@@ -227,8 +229,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The change check runs before saving. The flag is cleared afterwards even when the file was
-    ''' missing and nothing was written.
+    ''' The change check runs before saving. A missing file is created by the save.
     ''' </summary>
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         sub_chk_henko()
@@ -246,31 +247,34 @@ Partial Public Class Form1
         Dim a As Byte
         Dim b As Byte
 
-        ' Writing happens only when faillname already exists. Otherwise only a message is shown.
+        ' When faillname does not exist yet, a message says so and the file is then written.
         If Dir(faillname) = "" Then
             Msg = faillname + " と言う名のファイルがありませんので" + vbCr
             Msg = Msg + "新たに作成します。"
             If MsgBox(Msg, 0, "ﾌｧｲﾙの作成 ?") = MsgBoxResult.Cancel Then Exit Sub
-        Else
+        End If
             ' Output mode replaces the whole file, so every entry must be in the arrays before
             ' this point. File number 1 is fixed.
             FileOpen(1, faillname, OpenMode.Output)
 
-            ' The file holds f_in_max and then sixteen fields for each entry in this fixed order.
+            ' The file holds the entry count and then sixteen fields for each entry in this fixed
+            ' order. The count is m_in_max + 1, the entries written below; it equals f_in_max except
+            ' after a cancelled create, when f_in_max is still 0 and a count of 0 would fail to load.
             ' Write puts strings in quotes and Booleans as #TRUE# or #FALSE#. Changing the order
             ' or the count changes the file layout.
-            Write(1, f_in_max)
+            Write(1, m_in_max + 1)
             ' Entries run from 0 to m_in_max inclusive. Every fa_ array must have at least
             ' m_in_max + 1 elements.
+            ' Input は文字の中の " を読めず後の項目がずれるので、全角の＂にして書く
             For b = 0 To m_in_max
-                Write(1, f_tane_name(b))
-                Write(1, fa_da_in1(b))
-                Write(1, fa_da_in2(b))
-                Write(1, fa_da_in3(b))
-                Write(1, fa_da_memo1(b))
-                Write(1, fa_da_memo2(b))
-                Write(1, fa_da_memo3(b))
-                Write(1, fa_da_memo4(b))
+                Write(1, f_tane_name(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_in1(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_in2(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_in3(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_memo1(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_memo2(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_memo3(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fa_da_memo4(b).Replace(""""c, ChrW(&HFF02)))
                 Write(1, fa_da_chk1(b))
                 Write(1, fa_da_chk2(b))
                 Write(1, fa_da_chk3(b))
@@ -303,7 +307,6 @@ Partial Public Class Form1
             da_chk7 = fa_da_chk7(fa_ima_po)
             da_chk8 = fa_da_chk8(fa_ima_po)
             f_henko = False
-        End If
 
     End Sub
 

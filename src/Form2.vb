@@ -825,10 +825,9 @@ Public Class Form2
         Tanename = Trim(Tanename)
         TextBox1.Text = Tanename
         Tane(Posi) = TextBox1.Text
-        ' The pattern "*" matches any text, including an empty box, so CInt always runs on the box
-        ' text; the box must hold a number. CInt rounds half to even before the value goes into
-        ' the Double: "2.5" gives 2 and "3.5" gives 4.
-        If TextBox2.Text Like "*" Then
+        ' A box that is empty or not a number keeps the stored days. CInt rounds half to even
+        ' before the value goes into the Double: "2.5" gives 2 and "3.5" gives 4.
+        If IsNumeric(TextBox2.Text) Then
             Hi1(Posi) = CInt(TextBox2.Text)
         End If
         ' Only text that ends in two-digit minutes and seconds, each starting with 0 to 5, is
@@ -838,19 +837,19 @@ Public Class Form2
         If TextBox3.Text Like "*:[0-5]#:[0-5]#" Then
             Ji1(Posi) = CDate(Trim(TextBox3.Text))
         End If
-        If TextBox4.Text Like "*" Then
+        If IsNumeric(TextBox4.Text) Then
             Hi2(Posi) = CInt(TextBox4.Text)
         End If
         If TextBox5.Text Like "*:[0-5]#:[0-5]#" Then
             Ji2(Posi) = CDate(Trim(TextBox5.Text))
         End If
-        If TextBox6.Text Like "*" Then
+        If IsNumeric(TextBox6.Text) Then
             Hi3(Posi) = CInt(TextBox6.Text)
         End If
         If TextBox7.Text Like "*:[0-5]#:[0-5]#" Then
             Ji3(Posi) = CDate(Trim(TextBox7.Text))
         End If
-        If TextBox8.Text Like "*" Then
+        If IsNumeric(TextBox8.Text) Then
             Hi4(Posi) = CInt(TextBox8.Text)
         End If
         If TextBox9.Text Like "*:[0-5]#:[0-5]#" Then
@@ -910,25 +909,25 @@ Public Class Form2
         ' Keeps a commit from landing in the blank slot 0.
         If Posi <= 0 Then Posi = 1
         Tane(Posi) = TextBox1.Text
-        If TextBox2.Text Like "*" Then
+        If IsNumeric(TextBox2.Text) Then
             Hi1(Posi) = CInt(TextBox2.Text)
         End If
         If TextBox3.Text Like "*:[0-5]#:[0-5]#" Then
             Ji1(Posi) = CDate(Trim(TextBox3.Text))
         End If
-        If TextBox4.Text Like "*" Then
+        If IsNumeric(TextBox4.Text) Then
             Hi2(Posi) = CInt(TextBox4.Text)
         End If
         If TextBox5.Text Like "*:[0-5]#:[0-5]#" Then
             Ji2(Posi) = CDate(Trim(TextBox5.Text))
         End If
-        If TextBox6.Text Like "*" Then
+        If IsNumeric(TextBox6.Text) Then
             Hi3(Posi) = CInt(TextBox6.Text)
         End If
         If TextBox7.Text Like "*:[0-5]#:[0-5]#" Then
             Ji3(Posi) = CDate(Trim(TextBox7.Text))
         End If
-        If TextBox8.Text Like "*" Then
+        If IsNumeric(TextBox8.Text) Then
             Hi4(Posi) = CInt(TextBox8.Text)
         End If
         If TextBox9.Text Like "*:[0-5]#:[0-5]#" Then
@@ -988,25 +987,25 @@ Public Class Form2
         ' Keeps the blank slot 0 from being overwritten by the boxes.
         If Posi > 0 Then
             Tane(Posi) = TextBox1.Text
-            If TextBox2.Text Like "*" Then
+            If IsNumeric(TextBox2.Text) Then
                 Hi1(Posi) = CInt(TextBox2.Text)
             End If
             If TextBox3.Text Like "*:[0-5]#:[0-5]#" Then
                 Ji1(Posi) = CDate(Trim(TextBox3.Text))
             End If
-            If TextBox4.Text Like "*" Then
+            If IsNumeric(TextBox4.Text) Then
                 Hi2(Posi) = CInt(TextBox4.Text)
             End If
             If TextBox5.Text Like "*:[0-5]#:[0-5]#" Then
                 Ji2(Posi) = CDate(Trim(TextBox5.Text))
             End If
-            If TextBox6.Text Like "*" Then
+            If IsNumeric(TextBox6.Text) Then
                 Hi3(Posi) = CInt(TextBox6.Text)
             End If
             If TextBox7.Text Like "*:[0-5]#:[0-5]#" Then
                 Ji3(Posi) = CDate(Trim(TextBox7.Text))
             End If
-            If TextBox8.Text Like "*" Then
+            If IsNumeric(TextBox8.Text) Then
                 Hi4(Posi) = CInt(TextBox8.Text)
             End If
             If TextBox9.Text Like "*:[0-5]#:[0-5]#" Then
@@ -1048,7 +1047,8 @@ Public Class Form2
             mizu1 = mizu(Syuset)
             memo1 = memo(Syuset)
 
-            Write(2, Tane0)
+            ' Input は文字の中の " を読めず後の項目がずれるので、全角の＂にして書く
+            Write(2, Tane0.Replace(""""c, ChrW(&HFF02)))
             Write(2, Hi01)
             Write(2, Ji01)
             Write(2, Hi02)
@@ -1057,8 +1057,8 @@ Public Class Form2
             Write(2, Ji03)
             Write(2, Hi04)
             Write(2, Ji04)
-            Write(2, mizu1)
-            Write(2, memo1)
+            Write(2, mizu1.Replace(""""c, ChrW(&HFF02)))
+            Write(2, memo1.Replace(""""c, ChrW(&HFF02)))
 
             Waku = Waku - 1
             Syuset = Syuset + 1

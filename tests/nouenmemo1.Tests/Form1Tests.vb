@@ -99,6 +99,8 @@ Public Class Form1Tests
         Const Jikoku As String = "2026/12/20 12:00:00"
         For Each kumi In {Tuple.Create(f.TextBox4, f.Button5), Tuple.Create(f.TextBox6, f.Button10),
                           Tuple.Create(f.TextBox7, f.Button11), Tuple.Create(f.TextBox9, f.Button14)}
+            '前の確定があっても逆算の種蒔きを使う
+            f.TextBox2.Text = Hajime
             kumi.Item1.Text = Jikoku
             kumi.Item2.PerformClick()
             Assert.Equal(Jikoku, kumi.Item1.Text)
@@ -272,6 +274,16 @@ Public Class Form1Tests
 
         Dim g = Kidou()
         Assert.Equal({"イ", "赤", "青"}, {g.TextBox1.Text, g.TextBox23.Text, g.TextBox24.Text})
+
+        '起動で作成を Cancel しても保存がファイルを作る。メモの " は全角で書いて後の項目をずらさない
+        File.Delete("畑1.dat")
+        Kotaeru(DialogResult.Cancel, DialogResult.OK)
+        Dim h = Kidou()
+        h.TextBox23.Text = "赤""い"
+        h.TextBox24.Text = "青"
+        h.Button23.PerformClick()
+        Dim k = Kidou()
+        Assert.Equal({"1", "赤" & ChrW(&HFF02) & "い", "青"}, {k.Label4.Text, k.TextBox23.Text, k.TextBox24.Text})
     End Sub
 
     '9 畑ファイル切替：変更を聞いて保存し、無いファイルは聞いて作り、そのファイルの色になる

@@ -20,6 +20,10 @@ Public Class SonotaTests
         f.Button2.PerformClick()
         Assert.Equal("2めだ豆", f.Label1.Text & f.TextBox1.Text)
         f.TextBox10.Text = "毎日"
+        '日数が空なら元のまま、メモの " は全角で書く
+        Dim heika = f.TextBox4.Text
+        f.TextBox4.Text = ""
+        f.RichTextBox1.Text = "甘い""実"
         f.Button1.PerformClick()
         Assert.Equal("1", f.Label1.Text)
         f.Button3.PerformClick()
@@ -29,7 +33,7 @@ Public Class SonotaTests
         f.Button4.PerformClick()
         Assert.Equal("やさがお", f.TextBox1.Text)
         f.Button2.PerformClick()
-        Assert.Equal("毎日", f.TextBox10.Text)
+        Assert.Equal({"毎日", heika, "甘い" & ChrW(&HFF02) & "実"}, {f.TextBox10.Text, f.TextBox4.Text, f.RichTextBox1.Text})
     End Sub
 
     '16 起動設定：名前と色と自動保存を書き込むと、次の起動の Form1 がそれを使う
