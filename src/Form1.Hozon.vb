@@ -185,8 +185,8 @@ Partial Public Class Form1
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         Msg = "このデーターを消します。"
-        ' Style 1 is OK/Cancel. Cancel leaves every field as it is.
-        If MsgBox(Msg, 1, "表示データ消去。") = MsgBoxResult.Cancel Then Exit Sub
+        ' Cancel leaves every field as it is.
+        If MsgBox(Msg, MsgBoxStyle.OkCancel, "表示データ消去。") = MsgBoxResult.Cancel Then Exit Sub
 
         TextBox1.Text = ""
         ' Clears every field of the entry. Counts go to 0 and the times go to midnight, so the
@@ -251,7 +251,7 @@ Partial Public Class Form1
         If Dir(faillname) = "" Then
             Msg = faillname + " と言う名のファイルがありませんので" + vbCr
             Msg = Msg + "新たに作成します。"
-            If MsgBox(Msg, 0, "ﾌｧｲﾙの作成 ?") = MsgBoxResult.Cancel Then Exit Sub
+            If MsgBox(Msg, MsgBoxStyle.OkOnly, "ﾌｧｲﾙの作成 ?") = MsgBoxResult.Cancel Then Exit Sub
         End If
             ' Output mode replaces the whole file, so every entry must be in the arrays before
             ' this point. File number 1 is fixed.
@@ -322,12 +322,11 @@ Partial Public Class Form1
                 f_henko = False
             Else
                 Msg = "データが、変更されています。保存しますか？"
-                ' Style 4 is Yes/No. No drops the edits, because the new file is loaded next.
-                If MsgBox(Msg, 4, "データ保存") = MsgBoxResult.Yes Then '　手動保存確認
+                ' No drops the edits, because the new file is loaded next.
+                If MsgBox(Msg, MsgBoxStyle.YesNo, "データ保存") = MsgBoxResult.Yes Then '　手動保存確認
                     Call subSaveDat()
                     f_henko = False
                 End If
-                '第２引数 MsgBoxStyle.YesNo
             End If
         End If
 
@@ -340,7 +339,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         Msg = "部分消去 このデーターを消します。"
-        If MsgBox(Msg, 1, "表示データ消去。") = MsgBoxResult.Cancel Then Exit Sub
+        If MsgBox(Msg, MsgBoxStyle.OkCancel, "表示データ消去。") = MsgBoxResult.Cancel Then Exit Sub
         TextBox2.Text = ""
             TextBox3.Text = ""
             TextBox4.Text = ""

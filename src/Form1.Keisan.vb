@@ -13,8 +13,8 @@ Partial Public Class Form1
 
         f_henko = True
         Msg = "この畑を消します。"
-        ' MsgBox returns 2 for Cancel, which leaves every plot untouched.
-        If MsgBox(Msg, MsgBoxStyle.OkCancel, "畑消去。") = 2 Then Exit Sub 'no
+        ' Cancel leaves every plot untouched.
+        If MsgBox(Msg, MsgBoxStyle.OkCancel, "畑消去。") = MsgBoxResult.Cancel Then Exit Sub 'no
 
         Call sub_chk_henko()
 

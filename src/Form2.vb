@@ -82,10 +82,9 @@ Public Class Form2
             Dim YeMsg As String
             YeMsg = "種v2.dat というﾌｧｲﾙは存在しません。"
             YeMsg = YeMsg & "新たに作成します。"
-            ' With no buttons argument MsgBox shows only OK, and 1 is the OK result. If the test
-            ' fails, no file is written and the arrays keep their type defaults: no name, 0 days,
-            ' midnight.
-            If MsgBox(YeMsg, , "ﾌｧｲﾙの作成 ?") = 1 Then 'ﾌｧｲﾙの作成が確認された
+            ' With no buttons argument MsgBox shows only OK. If the test fails, no file is written
+            ' and the arrays keep their type defaults: no name, 0 days, midnight.
+            If MsgBox(YeMsg, , "ﾌｧｲﾙの作成 ?") = MsgBoxResult.Ok Then 'ﾌｧｲﾙの作成が確認された
 
                 '***ここからは初期値をいれるｿﾌﾄ***
                 Posi = 0

@@ -99,7 +99,7 @@ Public Class Form5
             Msgs = "アラーム設定v2.dat というﾌｧｲﾙは存在しません。"
             Msgs = Msgs + "新たに作成します。"
             Dim retMsgs As MsgBoxResult
-            retMsgs = MsgBox(Msgs, MsgBoxStyle.DefaultButton1, "ﾌｧｲﾙの作成 ?")
+            retMsgs = MsgBox(Msgs, MsgBoxStyle.OkOnly, "ﾌｧｲﾙの作成 ?")
             If retMsgs = MsgBoxResult.Ok Then
                 ' Default contents are a 60-second cycle with the cycle stopped, then eight rows
                 ' of empty time, lead 0 and off. This is the same 25-field order that
@@ -677,7 +677,7 @@ Public Class Form5
             ' another. After OK the pending value is dropped.
             Msgd = "書き込める所が空いていません。"
             Dim retMsgd As MsgBoxResult
-            retMsgd = MsgBox(Msgd, MsgBoxStyle.DefaultButton1, "書込数オーバー")
+            retMsgd = MsgBox(Msgd, MsgBoxStyle.OkOnly, "書込数オーバー")
             If retMsgd = MsgBoxResult.Ok Then
                 strUke = ""
                 Msgd = ""
