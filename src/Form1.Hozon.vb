@@ -57,7 +57,7 @@ Partial Public Class Form1
         diffs = ((((sss * 24 * 60 * 60) + (v_hh * 60 * 60) + (v_mm * 60)) + v_ss) * -1)
 
         d_c = DateAdd(s1, diffs, d_c) '引算　実際方向
-        TextBox3.Text = CDate(d_c)
+        TextBox3.Text = d_c
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()
 
@@ -74,9 +74,6 @@ Partial Public Class Form1
         Dim diffs As Double
         Dim dd As DateTime '計算過程での、日付け比較結果獲得用
         Const s1 As DateInterval = DateInterval.Second
-        Dim v_hh As Integer 'とう　着〃　　時〃
-        Dim v_mm As Integer ' ・　着〃　　分〃
-        Dim v_ss As Integer ' ・　発〃　　秒〃
         Dim d_h_cc As Integer '着時刻ビット時
         Dim d_m_cc As Integer ' ・分
         Dim d_s_cc As Integer ' ・秒
@@ -124,7 +121,7 @@ Partial Public Class Form1
         ' second part cancel the first.
         diffs = diffs * -1
         d_c = DateAdd(s1, diffs, d_c)
-        TextBox3.Text = CDate(d_c)
+        TextBox3.Text = d_c
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()
     End Sub
@@ -159,7 +156,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        TextBox8.Text = CDate(Now)
+        TextBox8.Text = Now
 
     End Sub
 
@@ -244,7 +241,6 @@ Partial Public Class Form1
     ''' variables.
     ''' </summary>
     Private Sub subSaveDat()
-        Dim a As Byte
         Dim b As Byte
 
         ' When faillname does not exist yet, a message says so and the file is then written.

@@ -89,12 +89,11 @@ Partial Public Class Form1
     Private Sub Button18_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button18.Click
         '*********************************************************************************
         'ボタン１８、畑の追加
-        Dim in_max, Memo, SiType, kazu As Byte
+        Dim in_max, Memo, kazu As Byte
         Call sub_chk_henko()
-        SiType = fa_ima_po
         ' The new count is at most 99. Writes reach index f_in_max + 1, so the arrays need at
         ' least index 99.
-        If SiType < 98 And f_in_max < 99 Then
+        If fa_ima_po < 98 And f_in_max < 99 Then
             in_max = f_in_max
             f_henko = True
             ' Runs f_in_max - fa_ima_po + 1 times, walking down from the top so each slot is
@@ -322,8 +321,6 @@ Partial Public Class Form1
         Try
             If IsDate(TextBox3.Text) Then
                 datetansyu = CDate(TextBox3.Text)
-                TextBox3.Text = TextBox3.Text
-
             End If
         Catch
             MsgBox("日付と時刻を入れてください。(2)")
@@ -568,7 +565,7 @@ Partial Public Class Form1
         ' 0:00:00 give −(280,800 + 86,400) = −367,200 seconds, which is 4 days 6 hours earlier.
         dblyobi = (dblyobi + (tmp * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij) * -1
         Fix = DateAdd(syanai, dblyobi, datekeisan)
-        TextBox3.Text = CStr(Fix)
+        TextBox3.Text = Fix
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         ' keisan then recomputes every stage, TextBox6 included, from the new sowing time.
         Call keisan()   '計算する

@@ -15,8 +15,6 @@ Public Class Form2
 
     End Sub
 
-    Dim Tanename As Object
-
     ''' <summary>
     ''' Transfer variables for one record. Every Write and Input goes through these, one field at a
     ''' time.
@@ -820,9 +818,7 @@ Public Class Form2
     ''' ▼ button. Commits the boxes into the current slot, then steps back one entry.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Tanename = TextBox1.Text
-        Tanename = Trim(Tanename)
-        TextBox1.Text = Tanename
+        TextBox1.Text = Trim(TextBox1.Text)
         Tane(Posi) = TextBox1.Text
         ' A box that is empty or not a number keeps the stored days. CInt rounds half to even
         ' before the value goes into the Double: "2.5" gives 2 and "3.5" gives 4.
@@ -902,9 +898,7 @@ Public Class Form2
         Dim Waku As Byte
         Waku = 51
 
-        Tanename = TextBox1.Text
-        Tanename = Trim(Tanename)
-        TextBox1.Text = Tanename
+        TextBox1.Text = Trim(TextBox1.Text)
         ' Keeps a commit from landing in the blank slot 0.
         If Posi <= 0 Then Posi = 1
         Tane(Posi) = TextBox1.Text
@@ -980,9 +974,7 @@ Public Class Form2
         Dim Waku As Byte
         Waku = 51
 
-        Tanename = TextBox1.Text
-        Tanename = Trim(Tanename)
-        TextBox1.Text = Tanename
+        TextBox1.Text = Trim(TextBox1.Text)
         ' Keeps the blank slot 0 from being overwritten by the boxes.
         If Posi > 0 Then
             Tane(Posi) = TextBox1.Text
