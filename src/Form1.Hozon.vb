@@ -17,10 +17,10 @@ Partial Public Class Form1
 
         Dim d_c As DateTime
         Dim ss As String
-        Dim sss As Double
+        Dim sabun_day As Double
         Dim diffs As Double
         Dim dd As DateTime '計算過程での、日付け比較結果獲得用
-        Const s1 As DateInterval = DateInterval.Second
+        Const Itvl As DateInterval = DateInterval.Second
         Dim v_hh As Integer '計算中の時ビット
         Dim v_mm As Integer '　　〃　　分　ビット
         Dim v_ss As Integer '　　〃　　秒　ビット
@@ -44,7 +44,7 @@ Partial Public Class Form1
         '====================================================
         '1　経過時間 - 日付 + 時刻
         '====================================================
-        sss = Val(TextBox14.Text)
+        sabun_day = Val(TextBox14.Text)
 
         ' TextBox15 is parsed outside the Try, so it must already hold a time. Only its hour,
         ' minute and second are used; any date part is ignored.
@@ -54,9 +54,9 @@ Partial Public Class Form1
         v_ss = Second(dd) '秒　〃
         ' The result is negative so DateAdd goes back in time. For 3 days and 06:30:00: 3*86400 +
         ' 6*3600 + 30*60 = 282600 seconds back.
-        diffs = ((((sss * 24 * 60 * 60) + (v_hh * 60 * 60) + (v_mm * 60)) + v_ss) * -1)
+        diffs = ((((sabun_day * 24 * 60 * 60) + (v_hh * 60 * 60) + (v_mm * 60)) + v_ss) * -1)
 
-        d_c = DateAdd(s1, diffs, d_c) '引算　実際方向
+        d_c = DateAdd(Itvl, diffs, d_c) '引算　実際方向
         TextBox3.Text = d_c
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()
@@ -70,10 +70,10 @@ Partial Public Class Form1
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Dim d_c As DateTime
         Dim ss As String
-        Dim sss As Double
+        Dim sabun_day As Double
         Dim diffs As Double
         Dim dd As DateTime '計算過程での、日付け比較結果獲得用
-        Const s1 As DateInterval = DateInterval.Second
+        Const Itvl As DateInterval = DateInterval.Second
         Dim d_h_cc As Integer '着時刻ビット時
         Dim d_m_cc As Integer ' ・分
         Dim d_s_cc As Integer ' ・秒
@@ -99,28 +99,28 @@ Partial Public Class Form1
         '====================================================
         '2　経過時間 - 日付 + 時刻
         '====================================================
-        sss = Val(TextBox14.Text)
+        sabun_day = Val(TextBox14.Text)
         dd = CDate(TextBox15.Text) 'ねんこしょほの事前格納ビット
         d_h_cc = Hour(dd) '時のビットを取る
         d_m_cc = Minute(dd) '分　〃
         d_s_cc = Second(dd) '秒　〃
-        diffs = ((sss * 24 * 60 * 60) + (d_h_cc * 60 * 60) + (d_m_cc * 60)) + d_s_cc
+        diffs = ((sabun_day * 24 * 60 * 60) + (d_h_cc * 60 * 60) + (d_m_cc * 60)) + d_s_cc
         '====================================================
         '1　発芽時間 - 日付＋時刻
         '====================================================
-        sss = Val(TextBox16.Text)
+        sabun_day = Val(TextBox16.Text)
         dd = CDate(TextBox17.Text) 'ねんこしょほの事前格納ビット
         d_h_hh = Hour(dd) '時のビットを取る
         d_m_hh = Minute(dd) '分　〃
         d_s_hh = Second(dd) '秒　〃
         ' Adds the second interval to the first. For 2 days 01:00 and 5 days 12:00: 176400 +
         ' 475200 = 651600 seconds, or 7 days 13 hours.
-        diffs = ((((diffs + (sss * 24 * 60 * 60)) + (d_h_hh * 60 * 60)) + (d_m_hh * 60)) + d_s_hh)
+        diffs = ((((diffs + (sabun_day * 24 * 60 * 60)) + (d_h_hh * 60 * 60)) + (d_m_hh * 60)) + d_s_hh)
 
         ' The sign is turned only after both parts are summed. Turning it earlier would make the
         ' second part cancel the first.
         diffs = diffs * -1
-        d_c = DateAdd(s1, diffs, d_c)
+        d_c = DateAdd(Itvl, diffs, d_c)
         TextBox3.Text = d_c
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         keisan()

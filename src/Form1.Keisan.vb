@@ -8,7 +8,7 @@ Partial Public Class Form1
     Private Sub Button17_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button17.Click
         '*********************************************************************************
         'ボタン１７、畑の消去
-        Dim in_max, Memo As Byte
+        Dim in_max, hata_po As Byte
         Dim kakunin As Boolean = False
 
         f_henko = True
@@ -23,30 +23,30 @@ Partial Public Class Form1
         If f_in_max - 1 = 0 And fa_ima_po = 0 Then kakunin = True
         in_max = f_in_max - 1       '畑数－１
         If in_max <> 0 Then
-            Memo = fa_ima_po
+            hata_po = fa_ima_po
 
             f_henko = True
-            ' Copies slot Memo+1 into Memo up to the old last index. Example: with 4 plots and
-            ' plot 1 current, slots 2 and 3 move to 1 and 2. The old slot 3 keeps its data but
+            ' Copies slot hata_po+1 into hata_po up to the old last index. Example: with 4 plots
+            ' and plot 1 current, slots 2 and 3 move to 1 and 2. The old slot 3 keeps its data but
             ' lies past the new count of 3.
-            Do While Memo <> in_max
-                f_tane_name(Memo) = f_tane_name(Memo + 1)  '名前
-                fa_da_in1(Memo) = fa_da_in1(Memo + 1)   '他
-                fa_da_in2(Memo) = fa_da_in2(Memo + 1)   '他
-                fa_da_in3(Memo) = fa_da_in3(Memo + 1)   '他
-                fa_da_memo1(Memo) = fa_da_memo1(Memo + 1)   '他
-                fa_da_memo2(Memo) = fa_da_memo2(Memo + 1)   '他
-                fa_da_memo3(Memo) = fa_da_memo3(Memo + 1)   '他
-                fa_da_memo4(Memo) = fa_da_memo4(Memo + 1)   '他
-                fa_da_chk1(Memo) = fa_da_chk1(Memo + 1)   'CheckBox1の値
-                fa_da_chk2(Memo) = fa_da_chk2(Memo + 1)   '他
-                fa_da_chk3(Memo) = fa_da_chk3(Memo + 1)   '他
-                fa_da_chk4(Memo) = fa_da_chk4(Memo + 1)   '他
-                fa_da_chk5(Memo) = fa_da_chk5(Memo + 1)   '他
-                fa_da_chk6(Memo) = fa_da_chk6(Memo + 1)   '他
-                fa_da_chk7(Memo) = fa_da_chk7(Memo + 1)   '他
-                fa_da_chk8(Memo) = fa_da_chk8(Memo + 1)   '他
-                Memo = Memo + 1
+            Do While hata_po <> in_max
+                f_tane_name(hata_po) = f_tane_name(hata_po + 1)  '名前
+                fa_da_in1(hata_po) = fa_da_in1(hata_po + 1)   '他
+                fa_da_in2(hata_po) = fa_da_in2(hata_po + 1)   '他
+                fa_da_in3(hata_po) = fa_da_in3(hata_po + 1)   '他
+                fa_da_memo1(hata_po) = fa_da_memo1(hata_po + 1)   '他
+                fa_da_memo2(hata_po) = fa_da_memo2(hata_po + 1)   '他
+                fa_da_memo3(hata_po) = fa_da_memo3(hata_po + 1)   '他
+                fa_da_memo4(hata_po) = fa_da_memo4(hata_po + 1)   '他
+                fa_da_chk1(hata_po) = fa_da_chk1(hata_po + 1)   'CheckBox1の値
+                fa_da_chk2(hata_po) = fa_da_chk2(hata_po + 1)   '他
+                fa_da_chk3(hata_po) = fa_da_chk3(hata_po + 1)   '他
+                fa_da_chk4(hata_po) = fa_da_chk4(hata_po + 1)   '他
+                fa_da_chk5(hata_po) = fa_da_chk5(hata_po + 1)   '他
+                fa_da_chk6(hata_po) = fa_da_chk6(hata_po + 1)   '他
+                fa_da_chk7(hata_po) = fa_da_chk7(hata_po + 1)   '他
+                fa_da_chk8(hata_po) = fa_da_chk8(hata_po + 1)   '他
+                hata_po = hata_po + 1
             Loop
             ' When the last plot is deleted, the selection steps back so it still points inside
             ' the shorter list.
@@ -60,23 +60,23 @@ Partial Public Class Form1
             m_in_max = f_in_max - 1       '畑数－１
         End If
         If kakunin = True Then
-            Memo = fa_ima_po
-            f_tane_name(Memo) = ""  '名前
-            fa_da_in1(Memo) = ""   '他
-            fa_da_in2(Memo) = ""   '他
-            fa_da_in3(Memo) = ""   '他
-            fa_da_memo1(Memo) = ""   '他
-            fa_da_memo2(Memo) = ""   '他
-            fa_da_memo3(Memo) = ""   '他
-            fa_da_memo4(Memo) = ""   '他
-            fa_da_chk1(Memo) = False   'CheckBox1の値
-            fa_da_chk2(Memo) = False   '他
-            fa_da_chk3(Memo) = False   '他
-            fa_da_chk4(Memo) = False   '他
-            fa_da_chk5(Memo) = False   '他
-            fa_da_chk6(Memo) = False   '他
-            fa_da_chk7(Memo) = False   '他
-            fa_da_chk8(Memo) = False   '他
+            hata_po = fa_ima_po
+            f_tane_name(hata_po) = ""  '名前
+            fa_da_in1(hata_po) = ""   '他
+            fa_da_in2(hata_po) = ""   '他
+            fa_da_in3(hata_po) = ""   '他
+            fa_da_memo1(hata_po) = ""   '他
+            fa_da_memo2(hata_po) = ""   '他
+            fa_da_memo3(hata_po) = ""   '他
+            fa_da_memo4(hata_po) = ""   '他
+            fa_da_chk1(hata_po) = False   'CheckBox1の値
+            fa_da_chk2(hata_po) = False   '他
+            fa_da_chk3(hata_po) = False   '他
+            fa_da_chk4(hata_po) = False   '他
+            fa_da_chk5(hata_po) = False   '他
+            fa_da_chk6(hata_po) = False   '他
+            fa_da_chk7(hata_po) = False   '他
+            fa_da_chk8(hata_po) = False   '他
         End If
         ' Runs on every path, so the display follows the possibly moved selection.
         Call sub_ima_point(fa_ima_po)
@@ -89,7 +89,7 @@ Partial Public Class Form1
     Private Sub Button18_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button18.Click
         '*********************************************************************************
         'ボタン１８、畑の追加
-        Dim in_max, Memo, kazu As Byte
+        Dim in_max, hata_po, kazu As Byte
         Call sub_chk_henko()
         ' The new count is at most 99. Writes reach index f_in_max + 1, so the arrays need at
         ' least index 99.
@@ -122,23 +122,23 @@ Partial Public Class Form1
                 End If
             Next kazu
             fa_ima_po = fa_ima_po + 1
-            Memo = fa_ima_po
-            f_tane_name(Memo) = ""  '名前
-            fa_da_in1(Memo) = ""   '他
-            fa_da_in2(Memo) = ""   '他
-            fa_da_in3(Memo) = ""   '他
-            fa_da_memo1(Memo) = ""   '他
-            fa_da_memo2(Memo) = ""   '他
-            fa_da_memo3(Memo) = ""   '他
-            fa_da_memo4(Memo) = ""   '他
-            fa_da_chk1(Memo) = False   'CheckBox1の値
-            fa_da_chk2(Memo) = False   '他
-            fa_da_chk3(Memo) = False   '他
-            fa_da_chk4(Memo) = False   '他
-            fa_da_chk5(Memo) = False   '他
-            fa_da_chk6(Memo) = False   '他
-            fa_da_chk7(Memo) = False   '他
-            fa_da_chk8(Memo) = False   '他
+            hata_po = fa_ima_po
+            f_tane_name(hata_po) = ""  '名前
+            fa_da_in1(hata_po) = ""   '他
+            fa_da_in2(hata_po) = ""   '他
+            fa_da_in3(hata_po) = ""   '他
+            fa_da_memo1(hata_po) = ""   '他
+            fa_da_memo2(hata_po) = ""   '他
+            fa_da_memo3(hata_po) = ""   '他
+            fa_da_memo4(hata_po) = ""   '他
+            fa_da_chk1(hata_po) = False   'CheckBox1の値
+            fa_da_chk2(hata_po) = False   '他
+            fa_da_chk3(hata_po) = False   '他
+            fa_da_chk4(hata_po) = False   '他
+            fa_da_chk5(hata_po) = False   '他
+            fa_da_chk6(hata_po) = False   '他
+            fa_da_chk7(hata_po) = False   '他
+            fa_da_chk8(hata_po) = False   '他
             f_in_max = f_in_max + 1
             m_in_max = f_in_max - 1
         Else
@@ -199,21 +199,20 @@ Partial Public Class Form1
     Sub keisan()
         Dim datetansyu As Date
         Dim Lstrtansyu As String
-        Dim hasi As Byte
-        Dim syanai As DateInterval = DateInterval.Second
+        Dim tane_no As Byte
+        Dim Itvl As DateInterval = DateInterval.Second
         Dim datekaika As Date
         Dim Lstrday1 As String
         Dim datehaika As Date
         Dim Lstrday2 As String
         Dim Hi As Double
-        Dim hness, mness As Integer
-        Dim dblyobi As Double
-        Dim Dnen, Dka As Integer
-        Dim Mij As Integer
+        Dim intHour, intMinute As Integer
+        Dim dblByou As Double
+        Dim intSecond As Integer
         Dim datekeituu As Date
-        Dim Lstrketujitu As String
+        Dim Lstrrakujitu As String
         Dim datehati As Date
-        Dim Lstrhati As String
+        Dim Lstrketujitu As String
         Dim datehie As Date
         Dim SiWeek As Byte
         ' Index 0 is unused because Weekday returns 1 for Sunday through 7 for Saturday.
@@ -278,24 +277,24 @@ Partial Public Class Form1
             TextBox9.Font = New Font(TextBox9.Font.FontFamily, 10.0F, FontStyle.Regular)
             Exit Sub
         Else
-            hasi = 0
+            tane_no = 0
             ' Searches Tane(0) to Tane(50). If no name matches, the day and time boxes keep their
             ' earlier values.
             Do
-                If Tanename = Tane(hasi) Then
-                    TextBox10.Text = Hi1(hasi)
-                    TextBox12.Text = Hi2(hasi)
-                    TextBox14.Text = Hi3(hasi)
-                    TextBox16.Text = Hi4(hasi)
-                    TextBox11.Text = Ji1(hasi)
-                    TextBox13.Text = Ji2(hasi)
-                    TextBox15.Text = Ji3(hasi)
-                    TextBox17.Text = Ji4(hasi)
-                    TextBox28.Text = mizu(hasi)
+                If Tanename = Tane(tane_no) Then
+                    TextBox10.Text = Hi1(tane_no)
+                    TextBox12.Text = Hi2(tane_no)
+                    TextBox14.Text = Hi3(tane_no)
+                    TextBox16.Text = Hi4(tane_no)
+                    TextBox11.Text = Ji1(tane_no)
+                    TextBox13.Text = Ji2(tane_no)
+                    TextBox15.Text = Ji3(tane_no)
+                    TextBox17.Text = Ji4(tane_no)
+                    TextBox28.Text = mizu(tane_no)
                     Exit Do
                 End If
-                hasi = hasi + 1
-            Loop Until hasi > 50
+                tane_no = tane_no + 1
+            Loop Until tane_no > 50
         End If
         Dim d_tmp As String = TextBox2.Text             '変換の前作
         ' Only year/month/day followed by hh:mm:ss, with two-digit month and day, overrides
@@ -349,14 +348,14 @@ Partial Public Class Form1
         '開花***********************************************************************
         Hi = Val(TextBox10.Text)           '平均日数のテキストボックス１０から取り込む
         datekaika = CDate(TextBox11.Text)           '見えないテキストボックス１１から取り込む
-        hness = Hour(datekaika)
-        mness = Minute(datekaika)
-        Mij = Second(datekaika)
+        intHour = Hour(datekaika)
+        intMinute = Minute(datekaika)
+        intSecond = Second(datekaika)
         ' Example: 3 days and 6:30:00 give 3×86,400 + 6×3,600 + 30×60 = 282,600 seconds.
-        dblyobi = (Hi * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij
+        dblByou = (Hi * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond
         ' Flowering and fruiting count from sowing; closing counts from flowering, and fruit drop
         ' from fruiting.
-        datekaika = DateAdd(syanai, dblyobi, datetansyu)
+        datekaika = DateAdd(Itvl, dblByou, datetansyu)
         strKaika = CStr(datekaika)
         Lstrday1 = fucTime00(CStr(datekaika))
         TextBox4.Text = Lstrday1
@@ -368,16 +367,16 @@ Partial Public Class Form1
         '閉花***********************************************************************
         Hi = Val(TextBox12.Text)    '平均日数０のテキストボックス１２から取り込む
         datehaika = CDate(TextBox13.Text)     '見えないテキストボックス１３から取り込む
-        hness = Hour(datehaika)
-        mness = Minute(datehaika)
-        Mij = Second(datehaika)
+        intHour = Hour(datehaika)
+        intMinute = Minute(datehaika)
+        intSecond = Second(datehaika)
         ' Zero days with the exact text "0:00:00" means there is no closing stage. In that case 12
         ' hours is used for strHeika only, and the closing boxes stay empty.
         If TextBox12.Text = "0" And TextBox13.Text = "0:00:00" Then
-            hness = 12
+            intHour = 12
         End If
-        dblyobi = (Hi * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij
-        datehaika = DateAdd(syanai, dblyobi, datekaika)
+        dblByou = (Hi * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond
+        datehaika = DateAdd(Itvl, dblByou, datekaika)
         strHeika = CStr(datehaika)
         Lstrday2 = fucTime00(CStr(datehaika))
         '11は０のときなくなる
@@ -394,38 +393,37 @@ Partial Public Class Form1
         '結実(０～5)*****************************************************************
         Hi = Val(TextBox14.Text)      '結実数のテキストボックス１４から取り込む
         datekeituu = CDate(TextBox15.Text)     '見えないテキストボックス１５から取り込む
-        hness = Hour(datekeituu)
-        mness = Minute(datekeituu)
-        Mij = Second(datekeituu)
-        dblyobi = (Hi * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij
-        datehati = DateAdd(syanai, dblyobi, datetansyu)
+        intHour = Hour(datekeituu)
+        intMinute = Minute(datekeituu)
+        intSecond = Second(datekeituu)
+        dblByou = (Hi * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond
+        datehati = DateAdd(Itvl, dblByou, datetansyu)
         strKetujitu = CStr(datehati)
-        Lstrhati = fucTime00(CStr(datehati))
-        TextBox7.Text = Lstrhati
+        Lstrketujitu = fucTime00(CStr(datehati))
+        TextBox7.Text = Lstrketujitu
         SiWeek = Weekday(datehati)
         TextBox21.Text = yobi(SiWeek)
         '****************************************************************************
         '落実(1～6)*****************************************************************
         Hi = Val(TextBox16.Text)  '１～６
         datehie = CDate(TextBox17.Text)
-        ' Dnen and Dka hold the hour and minute here.
-        Dnen = Hour(datehie)
-        Dka = Minute(datehie)
-        Mij = Second(datehie)
+        intHour = Hour(datehie)
+        intMinute = Minute(datehie)
+        intSecond = Second(datehie)
         ' Same rule for fruit drop: 1 day is used for strRakujitu only, and the boxes stay empty.
         If TextBox16.Text = "0" And TextBox17.Text = "0:00:00" Then
             Hi = 1
         End If
-        dblyobi = (Hi * 24 * 60 * 60) + (Dnen * 60 * 60) + (Dka * 60) + Mij
-        datekeituu = DateAdd(syanai, dblyobi, datehati)
+        dblByou = (Hi * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond
+        datekeituu = DateAdd(Itvl, dblByou, datehati)
         strRakujitu = CStr(datekeituu)
-        Lstrketujitu = fucTime00(CStr(datekeituu))
+        Lstrrakujitu = fucTime00(CStr(datekeituu))
         '１～６は０のときなくなる
         If TextBox16.Text = "0" And TextBox17.Text = "0:00:00" Then
             TextBox9.Text = ""
             TextBox22.Text = ""
         Else
-            TextBox9.Text = Lstrketujitu
+            TextBox9.Text = Lstrrakujitu
             SiWeek = Weekday(datekeituu)
             TextBox22.Text = yobi(SiWeek)
         End If
@@ -443,14 +441,14 @@ Partial Public Class Form1
         '時間が00なら00を追加する
         '**************************************************************************
         Dim dateTmp As Date
-        Dim Thou As Integer
-        Dim mness As Integer
-        Dim Mij As Integer
+        Dim intHour As Integer
+        Dim intMinute As Integer
+        Dim intSecond As Integer
         dateTmp = CDate(strSyoriTime)
-        Thou = Hour(dateTmp)
-        mness = Minute(dateTmp)
-        Mij = Second(dateTmp)
-        If Thou = 0 And mness = 0 And Mij = 0 Then
+        intHour = Hour(dateTmp)
+        intMinute = Minute(dateTmp)
+        intSecond = Second(dateTmp)
+        If intHour = 0 And intMinute = 0 And intSecond = 0 Then
             fucTime00 = strSyoriTime & " 0:00:00"
         Else
             fucTime00 = strSyoriTime
@@ -465,7 +463,7 @@ Partial Public Class Form1
     Private Sub hiji_check()
         Dim tmp As Double
         Dim tmpD As Date             '使い捨て日付
-        Dim tansye As Byte
+        Dim tane_no As Byte
         Try         '読み込んだときの日付数値チェック
             tmp = Val(TextBox10.Text)
             tmpD = CDate(TextBox11.Text)
@@ -491,22 +489,22 @@ Partial Public Class Form1
                 Exit Sub
             Else
                 ' If the name is not found, the boxes keep the text that failed.
-                tansye = 0
+                tane_no = 0
                 Do
-                    If Tanename = Tane(tansye) Then
-                        TextBox10.Text = Hi1(tansye)
-                        TextBox12.Text = Hi2(tansye)
-                        TextBox14.Text = Hi3(tansye)
-                        TextBox16.Text = Hi4(tansye)
-                        TextBox11.Text = Ji1(tansye)
-                        TextBox13.Text = Ji2(tansye)
-                        TextBox15.Text = Ji3(tansye)
-                        TextBox17.Text = Ji4(tansye)
-                        TextBox28.Text = mizu(tansye)
+                    If Tanename = Tane(tane_no) Then
+                        TextBox10.Text = Hi1(tane_no)
+                        TextBox12.Text = Hi2(tane_no)
+                        TextBox14.Text = Hi3(tane_no)
+                        TextBox16.Text = Hi4(tane_no)
+                        TextBox11.Text = Ji1(tane_no)
+                        TextBox13.Text = Ji2(tane_no)
+                        TextBox15.Text = Ji3(tane_no)
+                        TextBox17.Text = Ji4(tane_no)
+                        TextBox28.Text = mizu(tane_no)
                         Exit Do
                     End If
-                    tansye = tansye + 1
-                Loop Until tansye > 50        'あり得ない
+                    tane_no = tane_no + 1
+                Loop Until tane_no > 50        'あり得ない
             End If
         End Try                   'チェック終わり
     End Sub
@@ -527,8 +525,8 @@ Partial Public Class Form1
         '**************************************************************************
         '今日から何日か前を計算する
         Dim datekeisan As Date
-        Dim dblyobi As Double
-        Dim syanai As DateInterval = DateInterval.Second
+        Dim dblByou As Double
+        Dim Itvl As DateInterval = DateInterval.Second
         Dim strKeisan2 As String
         ' Runs first so the time boxes parse in the CDate calls below.
         Call hiji_check()
@@ -546,26 +544,26 @@ Partial Public Class Form1
             TextBox6.Text = Now     '基にならないと意味ないから付け足し
             Exit Sub
         End Try
-        Dim hness, mness As Integer
+        Dim intHour, intMinute As Integer
         Dim tmp As Double
-        Dim tmpD, Fix As Date
-        Dim Mij As Integer
+        Dim tmpD, datetansyu As Date
+        Dim intSecond As Integer
         tmp = Val(TextBox10.Text)           '平均日数のテキストボックス１０から取り込む
         tmpD = CDate(TextBox11.Text)           '見えないテキストボックス１１から取り込む
-        hness = Hour(tmpD)
-        mness = Minute(tmpD)
-        Mij = Second(tmpD)
-        dblyobi = (tmp * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij
+        intHour = Hour(tmpD)
+        intMinute = Minute(tmpD)
+        intSecond = Second(tmpD)
+        dblByou = (tmp * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond
         tmp = Val(TextBox12.Text)    '平均日数０のテキストボックス１２から取り込む
         tmpD = CDate(TextBox13.Text)     '見えないテキストボックス１３から取り込む
-        hness = Hour(tmpD)
-        mness = Minute(tmpD)
-        Mij = Second(tmpD)
+        intHour = Hour(tmpD)
+        intMinute = Minute(tmpD)
+        intSecond = Second(tmpD)
         ' The negation moves back in time. Example: flowering 3 days 6:00:00 and closing 1 day
         ' 0:00:00 give −(280,800 + 86,400) = −367,200 seconds, which is 4 days 6 hours earlier.
-        dblyobi = (dblyobi + (tmp * 24 * 60 * 60) + (hness * 60 * 60) + (mness * 60) + Mij) * -1
-        Fix = DateAdd(syanai, dblyobi, datekeisan)
-        TextBox3.Text = Fix
+        dblByou = (dblByou + (tmp * 24 * 60 * 60) + (intHour * 60 * 60) + (intMinute * 60) + intSecond) * -1
+        datetansyu = DateAdd(Itvl, dblByou, datekeisan)
+        TextBox3.Text = datetansyu
         TextBox2.Text = ""          '前の確定が逆算の種蒔きを上書きしないように
         ' keisan then recomputes every stage, TextBox6 included, from the new sowing time.
         Call keisan()   '計算する

@@ -67,11 +67,11 @@ Public Class Form2
     ''' </summary>
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Syuset As Byte
-        ' Yo1 counts down the records to write. Syuset is the array index, and while reading it
+        ' Waku counts down the records to write. Syuset is the array index, and while reading it
         ' also counts the records read. Both are Byte.
-        Dim Yo1 As Byte
+        Dim Waku As Byte
         '変数の初期化
-        Yo1 = 51
+        Waku = 51
         Posi = 1
         TaneFileName = "種v2.dat" 'ファイル名の設定
 
@@ -722,7 +722,7 @@ Public Class Form2
                 ' next one.
                 FileOpen(2, TaneFileName, OpenMode.Output)
                 ' Runs 51 times, writing slots 0 to 50 in index order.
-                Do While Yo1 <> 0
+                Do While Waku <> 0
 
                     Tane0 = Tane(Syuset)
                     Hi01 = Hi1(Syuset)
@@ -746,7 +746,7 @@ Public Class Form2
                     Write(2, Ji04)
                     Write(2, mizu1)
                     Write(2, memo1)
-                    Yo1 = Yo1 - 1
+                    Waku = Waku - 1
                     Syuset = Syuset + 1
                 Loop
                 FileClose(2)

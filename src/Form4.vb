@@ -12,12 +12,12 @@ Public Class Form4
     End Sub
 
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim hasi As Integer
+        Dim tane_no As Integer
         Me.Text = "種メモ " & strTane_set
         ' Tane と strMemo は Form1_Load が 種v2.dat から読んでいる
-        For hasi = 0 To 50
-            If Tane(hasi) = strTane_set Then
-                RichTextBox1.Text = Replace(strMemo(hasi), vbCr, vbCrLf) 'メモの改行は vbCr
+        For tane_no = 0 To 50
+            If Tane(tane_no) = strTane_set Then
+                RichTextBox1.Text = Replace(strMemo(tane_no), vbCr, vbCrLf) 'メモの改行は vbCr
                 Exit For
             End If
         Next
