@@ -320,7 +320,7 @@ Partial Public Class Form1
         '1:59の入力があっても認識できない
         Dim sabun_day As Double
         Dim sabun_hour As Integer
-        Dim sabun_minus As Integer
+        Dim sabun_minute As Integer
         Dim sabun_sec As Integer
         Dim sabun_date As Double
         Dim d2 As DateTime
@@ -357,9 +357,9 @@ Partial Public Class Form1
         ' Only the hour, minute and second of TextBox11 are used, so the time part is limited to 0
         ' to 23 hours.
         sabun_hour = Hour(d2)
-        sabun_minus = Minute(d2)
+        sabun_minute = Minute(d2)
         sabun_sec = Second(d2)
-        sabun_date = sabun_day * 24 * 60 * 60 + sabun_hour * 60 * 60 + sabun_minus * 60
+        sabun_date = sabun_day * 24 * 60 * 60 + sabun_hour * 60 * 60 + sabun_minute * 60
         ' The offset is negated so DateAdd moves backward in time.
         sabun_date = (sabun_date + sabun_sec) * -1
         d1 = DateAdd(Itvl, sabun_date, d1)
