@@ -261,16 +261,15 @@ Partial Public Class Form1
             Write(1, m_in_max + 1)
             ' Entries run from 0 to m_in_max inclusive. Every fa_ array must have at least
             ' m_in_max + 1 elements.
-            ' Input は文字の中の " を読めず後の項目がずれるので、全角の＂にして書く
             For b = 0 To m_in_max
-                Write(1, f_tane_name(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_in1(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_in2(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_in3(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_memo1(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_memo2(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_memo3(b).Replace(""""c, ChrW(&HFF02)))
-                Write(1, fa_da_memo4(b).Replace(""""c, ChrW(&HFF02)))
+                Write(1, fucZenkakuQuote(f_tane_name(b)))
+                Write(1, fucZenkakuQuote(fa_da_in1(b)))
+                Write(1, fucZenkakuQuote(fa_da_in2(b)))
+                Write(1, fucZenkakuQuote(fa_da_in3(b)))
+                Write(1, fucZenkakuQuote(fa_da_memo1(b)))
+                Write(1, fucZenkakuQuote(fa_da_memo2(b)))
+                Write(1, fucZenkakuQuote(fa_da_memo3(b)))
+                Write(1, fucZenkakuQuote(fa_da_memo4(b)))
                 Write(1, fa_da_chk1(b))
                 Write(1, fa_da_chk2(b))
                 Write(1, fa_da_chk3(b))

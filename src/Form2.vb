@@ -1038,8 +1038,7 @@ Public Class Form2
             mizu1 = mizu(Syuset)
             memo1 = memo(Syuset)
 
-            ' Input は文字の中の " を読めず後の項目がずれるので、全角の＂にして書く
-            Write(2, Tane0.Replace(""""c, ChrW(&HFF02)))
+            Write(2, fucZenkakuQuote(Tane0))
             Write(2, Hi01)
             Write(2, Ji01)
             Write(2, Hi02)
@@ -1048,8 +1047,8 @@ Public Class Form2
             Write(2, Ji03)
             Write(2, Hi04)
             Write(2, Ji04)
-            Write(2, mizu1.Replace(""""c, ChrW(&HFF02)))
-            Write(2, memo1.Replace(""""c, ChrW(&HFF02)))
+            Write(2, fucZenkakuQuote(mizu1))
+            Write(2, fucZenkakuQuote(memo1))
 
             Waku = Waku - 1
             Syuset = Syuset + 1

@@ -11,4 +11,11 @@ Friend Module Module1
     Public blnFrag_f5 As Boolean
     Public blnFrag_Tim As Boolean
     Public strUke As String
+
+    ''' <summary>
+    ''' Input は文字の中の " を読めず後の項目がずれるので、書く前に全角の＂にする。
+    ''' </summary>
+    Public Function fucZenkakuQuote(ByVal str As String) As String
+        Return str.Replace(""""c, ChrW(&HFF02))
+    End Function
 End Module
